@@ -1,0 +1,19 @@
+Imports System.Data
+Imports ConvenientLib.Common.Extensions
+
+Public Class RepairModel
+	Property Table As String
+	Property Op As String
+	Property Msg_type As String
+	Property Msg_text As String
+	''' <summary>
+	''' Builds one result row of a table maintenance statement, reading the Table, Op, Msg_type and
+	''' Msg_text columns by name.
+	''' </summary>
+	Public Sub New(dr As IDataReader)
+		Table = DataReaderExtensions.Get(Of String)(dr, "Table")
+		Op = DataReaderExtensions.Get(Of String)(dr, "Op")
+		Msg_type = DataReaderExtensions.Get(Of String)(dr, "Msg_type")
+		Msg_text = DataReaderExtensions.Get(Of String)(dr, "Msg_text")
+	End Sub
+End Class
