@@ -8,6 +8,11 @@ Public Module Program
 		If Not DbConLoad(True) Then
 			End
 		End If
+		' `syriNia.exe bokgu` opens the older repair screen instead of the main window.
+		If Environment.GetCommandLineArgs().Contains("bokgu") Then
+			Call New frmBokgu().ShowDialog()
+			Return
+		End If
 
 		Dim view = New FrmMain()
 		Dim controller = New MainController(view)

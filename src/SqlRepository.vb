@@ -18,7 +18,7 @@ Public Class SqlRepository
 	End Function
 
 	Public Shared Sub RunFlush(kind As FlushKind)
-		Dim SQL As String = $"FLUSH {kind}"
+		Dim SQL As String = $"FLUSH {If(kind = FlushKind.TablesWithReadLock, "TABLES WITH READ LOCK", kind.ToString())}"
 		My_EXECUTE(myCon, SQL, "mysql")
 	End Sub
 End Class

@@ -3,10 +3,12 @@ Public Enum RepairKind
 	Repair
 	Optimize
 	Analyze
+	DataBase
 End Enum
 
 ''' <summary>
-''' Member names are written verbatim after FLUSH, so renaming one changes the SQL sent.
+''' Member names are written verbatim after FLUSH, so renaming one changes the SQL sent;
+''' SqlRepository.RunFlush spells out TablesWithReadLock as TABLES WITH READ LOCK.
 ''' </summary>
 Public Enum FlushKind
 	Hosts
