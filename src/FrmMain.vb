@@ -291,7 +291,9 @@ Public Class FrmMain
                 Dim sv As SheetView = sprCrashed.Sheets(0)
                 Dim i As Integer = sv.RowCount
                 sv.RowCount += 1
-                CellX(sv, i, "테이블명").Value = result.Table
+                ' The server names the table with its database ("db.table"); the row keeps the bare
+                ' name, which 재시도 runs again.
+                CellX(sv, i, "테이블명").Value = Mid(result.Table, Len(Database) + 2)
                 CellX(sv, i, "처리사항").Value = result.Msg_text
                 sprCrashed.SetViewportTopRow(0, i - 5)
             End Sub
