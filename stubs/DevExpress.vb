@@ -310,17 +310,7 @@ Namespace DevExpress.XtraEditors
                 MyBase.OnPaint(e)
                 Return
             End If
-            Using b As New SolidBrush(BackColor)
-                e.Graphics.FillRectangle(b, ClientRectangle)
-            End Using
-            Dim glyph As New Rectangle(1, Math.Max(0, (Height - 13) \ 2), 13, 13)
-            Dim state As ButtonState = If(Checked, ButtonState.Checked, ButtonState.Normal)
-            If Not Enabled Then state = state Or ButtonState.Inactive
-            ControlPaint.DrawRadioButton(e.Graphics, glyph, state)
-            Dim textRect As New Rectangle(17, 0, Math.Max(0, Width - 17), Height)
-            TextRenderer.DrawText(e.Graphics, Text, Font, textRect, If(Enabled, ForeColor, SystemColors.GrayText),
-                                  TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
-            If Focused AndAlso ShowFocusCues Then ControlPaint.DrawFocusRectangle(e.Graphics, textRect)
+            RadioMark.Paint(Me, e)
         End Sub
     End Class
 

@@ -249,15 +249,7 @@ Namespace DevComponents.DotNetBar.Controls
                 MyBase.OnPaint(e)
                 Return
             End If
-            Const box As Integer = 13
-            Dim top As Integer = Math.Max(0, (Height - box) \ 2)
-            Dim state As ButtonState = If(Checked, ButtonState.Checked, ButtonState.Normal)
-            If Not Enabled Then state = state Or ButtonState.Inactive
-            ControlPaint.DrawRadioButton(e.Graphics, 0, top, box, box, state)
-            Dim textRect As New Rectangle(box + 4, 0, Math.Max(0, Width - box - 4), Height)
-            TextRenderer.DrawText(e.Graphics, Text, Font, textRect, If(Enabled, ForeColor, SystemColors.GrayText),
-                                  TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.SingleLine)
-            If Focused AndAlso ShowFocusCues Then ControlPaint.DrawFocusRectangle(e.Graphics, textRect)
+            RadioMark.Paint(Me, e)
         End Sub
     End Class
 

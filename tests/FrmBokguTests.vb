@@ -1,14 +1,6 @@
 ''' <summary>The older screen's jobs, through frmBokgu as Program.Main starts it with `bokgu`.</summary>
 Public Class FrmBokguTests
-    Implements IDisposable
-
-    Public Sub New()
-        CreateSchema()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        DropSchema()
-    End Sub
+    Inherits SchemaTest
 
     Private Shared Function OpenBokgu(Optional chooseDb As Boolean = True) As frmBokgu
         Dim f As New frmBokgu()

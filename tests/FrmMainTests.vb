@@ -2,15 +2,7 @@ Imports FarPoint.Win.Spread
 
 ''' <summary>The main window's jobs, through FrmMain and MainController as Program.Main joins them.</summary>
 Public Class FrmMainTests
-    Implements IDisposable
-
-    Public Sub New()
-        CreateSchema()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        DropSchema()
-    End Sub
+    Inherits SchemaTest
 
     Private Shared Function OpenMain(Optional chooseDb As Boolean = True) As FrmMain
         Dim view As New FrmMain()

@@ -121,9 +121,13 @@ Public Module UiSupport
     Public Function Engine(table As String) As String
         Return CStr(Sql("SELECT ENGINE FROM information_schema.TABLES WHERE TABLE_SCHEMA = @p0 AND TABLE_NAME = @p1", Db, table))
     End Function
+End Module
+
+Public MustInherit Class SchemaTest
+    Implements IDisposable
 
     ''' <summary>A fresh schema with three MyISAM tables and a view; connects as Program.Main does.</summary>
-    Public Sub CreateSchema()
+    Protected Sub New()
         Sql($"DROP DATABASE IF EXISTS {Db}; CREATE DATABASE {Db}; USE {Db};
 CREATE TABLE t1 (id INT) ENGINE=MyISAM; CREATE TABLE t2 (id INT) ENGINE=MyISAM; CREATE TABLE t3 (id INT) ENGINE=MyISAM;
 CREATE VIEW v1 AS SELECT 1 AS x;
@@ -132,8 +136,8 @@ SET GLOBAL log_output = 'TABLE'; SET GLOBAL general_log = 'ON'; TRUNCATE TABLE m
         Messages.Clear()
     End Sub
 
-    Public Sub DropSchema()
+    Public Sub Dispose() Implements IDisposable.Dispose
         My_EXECUTE(myCon, "UNLOCK TABLES", "mysql")
         Sql($"DROP DATABASE IF EXISTS {Db}; SET GLOBAL general_log = 'OFF'")
     End Sub
-End Module
+End Class
