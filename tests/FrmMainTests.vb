@@ -139,7 +139,8 @@ Public Class FrmMainTests
         Using locker = Connect()
             RunUi(Async Function()
                       Using f = OpenMain()
-                          Dim names = Tables(f).Take(3).ToArray()
+                          Dim names = Tables(f).Where(Function(t) t <> "v1").ToArray()
+                          Dim first = Array.IndexOf(Tables(f), names(0))
                           ' The second table waits for this lock, so the pause falls between tables.
                           Call New MySql.Data.MySqlClient.MySqlCommand($"LOCK TABLES {Db}.`{names(1)}` WRITE", locker).ExecuteNonQuery()
                           Tick(f, names)
@@ -147,7 +148,7 @@ Public Class FrmMainTests
                           Await Until(Function() CStr(CellX(f.sprRepair_Sheet1, 0, "처리사항").Value) = "OK")
                           f.btnStop.PerformClick()
                           Assert.Equal("재개", f.btnStop.Text)
-                          Assert.False(CBool(CellX(f.sprTbls_Sheet1, 0, "C").Value))
+                          Assert.False(CBool(CellX(f.sprTbls_Sheet1, first, "C").Value))
                           Call New MySql.Data.MySqlClient.MySqlCommand("UNLOCK TABLES", locker).ExecuteNonQuery()
                           Await Until(Function() CStr(CellX(f.sprRepair_Sheet1, 1, "처리사항").Value) = "OK")
                           Await Task.Delay(1000)
@@ -156,9 +157,9 @@ Public Class FrmMainTests
                           f.btnStop.PerformClick()
                           Await Until(Function() f.btnStart.Enabled AndAlso f.sprRepair_Sheet1.RowCount = 3)
                           Assert.Equal("일시정지", f.btnStop.Text)
-                          Assert.Equal({names(0), names(1), names(2)}, Column(f.sprRepair_Sheet1, "테이블명"))
+                          Assert.Equal(names, Column(f.sprRepair_Sheet1, "테이블명"))
                           Assert.Equal({"OK", "OK", "OK"}, Column(f.sprRepair_Sheet1, "처리사항"))
-                          Assert.True(CBool(CellX(f.sprTbls_Sheet1, 0, "C").Value))
+                          Assert.True(CBool(CellX(f.sprTbls_Sheet1, first, "C").Value))
                       End Using
                   End Function)
         End Using
