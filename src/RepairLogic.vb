@@ -74,7 +74,7 @@ Public Class RepairLogic
         'DB선정이 안된 상태를 가정하지는 않는다.
         _isRepairing = True
         Await Task.Yield
-        Dim result As RepairModel = SqlRepository.GetRepairResult(_kind.ToString, _view.Database, _tableName, _view.Options)
+        Dim result As RepairModel = SqlRepository.GetRepairResult(_kind.ToString, _view.Database, _tableName, If(_kind = _view.Kind, _view.Options, ""))
         ' Cancelling here stops the progress loop as soon as the server returns, because
         ' _isRepairing stays True until the end of this method.
         _tokenSource.Cancel

@@ -128,7 +128,7 @@ Public Class frmBokgu
 
     Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
 
-        If cmbDB.Text = "" OrElse sprTableList.Sheets(0).GetLastNonEmptyRow(NonEmptyItemFlag.Data) = 0 Then Exit Sub
+        If cmbDB.Text = "" OrElse sprTableList.Sheets(0).GetLastNonEmptyRow(NonEmptyItemFlag.Data) < 0 Then Exit Sub
 
         Dim DBNm As String
         Dim GB As Integer

@@ -80,6 +80,18 @@ Public Class FrmBokguTests
     End Sub
 
     <Fact>
+    Public Sub StartChecksTheOnlyTable()
+        Sql($"DROP TABLE {Db}.t2, {Db}.t3")
+        RunUi(Async Function()
+                  Using f = OpenBokgu()
+                      RunStart(f, "t1")
+                      Assert.Equal({"CHECK TABLE `t1`"}, Sent("CHECK TABLE%"))
+                      Assert.Contains("자료 체크 작업이 완료되었습니다.!!", Messages.Last())
+                  End Using
+              End Function)
+    End Sub
+
+    <Fact>
     Public Sub OptionWithOtherThanLettersIsDropped()
         RunUi(Async Function()
                   Using f = OpenBokgu()

@@ -122,8 +122,9 @@ Public Class FrmMainTests
         RunUi(Async Function()
                   Using f = OpenMain()
                       Sql($"DROP TABLE {Db}.t2")
+                      f.cmbOption.EditValue = "MEDIUM" ' REPAIR TABLE does not take it
                       Await RunStart(f, "t1", "t2")
-                      Assert.Equal(2, Sent("CHECK TABLE%").Length)
+                      Assert.Equal(2, Sent("CHECK TABLE% MEDIUM").Length)
                       Assert.Equal({"Repair TABLE `t2`"}, Sent("REPAIR TABLE%"))
                       Dim sv = f.sprRepair_Sheet1
                       Dim row = Array.IndexOf(Column(sv, "테이블명"), "t2")
