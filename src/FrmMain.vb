@@ -411,6 +411,8 @@ Public Class FrmMain
 
     Private Async Sub btnReStart_Click(sender As Object, e As EventArgs) Handles btnReStart.Click
         IngDatasClear()
+        btnStop.Text = "일시정지"
+        btnStop.ImageOptions.SvgImage = My.Resources.Pause
 
         Await Start(GetCrashedTables())
     End Sub
@@ -421,10 +423,13 @@ Public Class FrmMain
     ''' </summary>
     Private Async Function Start(tables As IEnumerable(Of String)) As Task
         Call Running(True)
-        If Not Await _cont.Start(tables) Then
-            Msg("체크할 항목이 없습니다.!!", MessageBoxButtons.OK, 1, "")
-        End If
-        Call Running(False)
+        Try
+            If Not Await _cont.Start(tables) Then
+                Msg("체크할 항목이 없습니다.!!", MessageBoxButtons.OK, 1, "")
+            End If
+        Finally
+            Call Running(False)
+        End Try
     End Function
 
     ''' <summary>

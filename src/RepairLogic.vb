@@ -62,6 +62,8 @@ Public Class RepairLogic
         _tokenSource = New CancellationTokenSource
         Dim token As CancellationToken = _tokenSource.Token
 
+        ' Set before either task starts, so the progress loop cannot find it still False.
+        _isRepairing = True
         Dim t As Task(Of Boolean) = Task.Run(Async Function() Await Repair())
         Await Task.Run(Function() RepairProgress(token))
         Return Await t
@@ -72,13 +74,16 @@ Public Class RepairLogic
     ''' </summary>
     Private Async Function Repair() As Task(Of Boolean)
         'DB선정이 안된 상태를 가정하지는 않는다.
-        _isRepairing = True
         Await Task.Yield
-        Dim result As RepairModel = SqlRepository.GetRepairResult(_kind.ToString, _view.Database, _tableName, If(_kind = _view.Kind, _view.Options, ""))
-        ' Cancelling here stops the progress loop as soon as the server returns, because
-        ' _isRepairing stays True until the end of this method.
-        _tokenSource.Cancel
-        _tokenSource.Dispose
+        Dim result As RepairModel
+        Try
+            result = SqlRepository.GetRepairResult(_kind.ToString, _view.Database, _tableName, If(_kind = _view.Kind, _view.Options, ""))
+        Finally
+            ' Cancelling here stops the progress loop as soon as the server returns or the statement
+            ' throws, because _isRepairing stays True until the end of this method.
+            _tokenSource.Cancel
+            _tokenSource.Dispose
+        End Try
         ' Only an exact "OK" message counts as success.
         Dim isSuccessed As Boolean = result.Msg_text = "OK"
 

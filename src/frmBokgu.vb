@@ -147,9 +147,11 @@ Public Class frmBokgu
             GB = 2 : '자료최적화
         End If
 
-        Call TableRecover(DBNm, GB)
-
-        Me.Enabled = True
+        Try
+            Call TableRecover(DBNm, GB)
+        Finally
+            Me.Enabled = True
+        End Try
     End Sub
 
     Private Sub TableRecover(ByVal dbName As String, ByVal Recover As Integer)
@@ -304,6 +306,7 @@ loopNext:
         End With
 
         bar.Value = 0
+        bar.Maximum = 100
         bar.Text = "0%"
 
         Dim SQuery As String

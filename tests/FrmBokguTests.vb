@@ -75,6 +75,14 @@ Public Class FrmBokguTests
                       Assert.Equal({"OK", "OK"}, Column(f.sprRepairList_Sheet1, "처리사항"))
                       Assert.Equal(3, f.bar.Value)
                       Assert.Contains("자료 복구 작업이 완료되었습니다.!!", Messages.Last())
+
+                      f.cmbDB.SelectedIndex = (f.cmbDB.SelectedIndex + 1) Mod f.cmbDB.Items.Count
+                      f.cmbDB.SelectedItem = Db
+                      Assert.InRange(f.bar.Value, 0, f.bar.Maximum) ' a percentage again, not a row count
+
+                      Sql($"DROP DATABASE {Db}")
+                      Assert.Throws(Of MySql.Data.MySqlClient.MySqlException)(Sub() RunStart(f, "t1"))
+                      Assert.True(f.Enabled)
                   End Using
               End Function)
     End Sub

@@ -113,6 +113,11 @@ Public Class FrmMainTests
                       Assert.StartsWith("2/2 ", f.prgPnl.Description)
                       Assert.EndsWith(" 체크 중", f.prgPnl.Caption)
                       Assert.Equal(100, f.prgBar.Position)
+
+                      f.cmbDB.SelectedIndex = (f.cmbDB.SelectedIndex + 1) Mod f.cmbDB.Items.Count
+                      f.cmbDB.EditValue = Db
+                      Sql($"DROP DATABASE {Db}")
+                      Await RunStart(f, "t1") ' the check throws, and the run still ends
                   End Using
               End Function)
     End Sub
@@ -171,13 +176,18 @@ Public Class FrmMainTests
         RunUi(Async Function()
                   Using f = OpenMain()
                       Sql($"DROP TABLE {Db}.t2")
-                      Await RunStart(f, "t2")
+                      Tick(f, {"t2"})
+                      f.btnStart.PerformClick()
+                      f.btnStop.PerformClick() ' paused; t2 still finishes
+                      Await Until(Function() f.sprCrashed_Sheet1.RowCount = 2)
+                      Await Task.Delay(500)
                       Sql($"CREATE TABLE {Db}.t2 (id INT) ENGINE=MyISAM")
                       Dim crashed = f.sprCrashed_Sheet1
                       crashed.RowCount += 1
                       CellX(crashed, crashed.RowCount - 1, "테이블명").Value = "t1"
                       CellX(crashed, crashed.RowCount - 1, "처리사항").Value = "OK"
                       f.btnReStart.PerformClick()
+                      Assert.Equal("일시정지", f.btnStop.Text)
                       Await Until(Function() f.btnStart.Enabled)
                       Assert.Equal({"t2", "t2"}, Column(f.sprRepair_Sheet1, "테이블명"))
                       Assert.Equal({"OK", "OK"}, Column(f.sprRepair_Sheet1, "처리사항"))
