@@ -11,9 +11,9 @@ Public Class RepairModel
 	''' Msg_text columns by name.
 	''' </summary>
 	Public Sub New(dr As IDataReader)
-		Table = DataReaderExtensions.Get(Of String)(dr, "Table")
-		Op = DataReaderExtensions.Get(Of String)(dr, "Op")
-		Msg_type = DataReaderExtensions.Get(Of String)(dr, "Msg_type")
-		Msg_text = DataReaderExtensions.Get(Of String)(dr, "Msg_text")
+		Table = dr.Get(Of String)("Table")
+		Op = dr.Get(Of String)("Op")
+		Msg_type = dr.Get(Of String)("Msg_type")
+		Msg_text = dr.Get(Of String)("Msg_text")
 	End Sub
 End Class
