@@ -7,7 +7,7 @@ Public Class MainController
 	Private ReadOnly _view As IMain
 
 	Private tokenSource As CancellationTokenSource
-	Public CancelBool As boolean = false
+	Public CancelBool As Boolean = False
 
 	''' <summary>
 	''' Check is always followed by Repair; any other kind runs alone.
@@ -59,9 +59,9 @@ Public Class MainController
 	''' An empty list returns False without touching the grid; True means the loop ran, even if
 	''' cancelled.
 	''' </summary>
-	Friend Async Function Start(tables As IEnumerable(Of String)) As Task(Of boolean)
+	Friend Async Function Start(tables As IEnumerable(Of String)) As Task(Of Boolean)
 		tokenSource = New CancellationTokenSource()
-		dim maxCount = tables.Count
+		Dim maxCount = tables.Count
 
 		If maxCount = 0 Then
 			Return False

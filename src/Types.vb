@@ -1,5 +1,5 @@
 Public Enum RepairKind
-	[Check]
+	Check
 	Repair
 	Optimize
 	Analyze
@@ -12,7 +12,7 @@ End Enum
 ''' </summary>
 Public Enum FlushKind
 	Hosts
-	[Logs]
+	Logs
 	Privileges
 	Tables
 	TablesWithReadLock
