@@ -209,11 +209,10 @@ Public Class FrmMain
     ''' Optimize and Analyze get an empty option list, so Options is then empty.
     ''' </summary>
     Private Sub SetComboBoxOptions()
-        Dim bool As Boolean = True
         Select Case True
-            Case chkCheck.Checked = bool
+            Case chkCheck.Checked
                 SetComboBox(ComboBoxSetting.Options_Check)
-            Case chkRepair.Checked = bool
+            Case chkRepair.Checked
                 SetComboBox(ComboBoxSetting.Options_Repair)
             Case Else
                 SetComboBox(ComboBoxSetting.Options_None)
@@ -442,7 +441,7 @@ Public Class FrmMain
         PauseButtonImageChange(blnPause)
         If blnPause Then
             _cont.Stop()
-            Dim datas As New List(Of RecoverList)
+            Dim datas As List(Of RecoverList)
             ' The rows just read come first and any rows saved at an earlier pause are appended,
             ' so several pauses add up.
             If IngDatas.Count = 0 Then
