@@ -22,7 +22,7 @@ Public Class frmBokgu
     '   화면 Form_Load
     '   화면 Form_Closed
     '------------------------------------------------------------------------------
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmBokgu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim SQuery As String
         Dim dt As DataTable
@@ -291,7 +291,7 @@ loopNext:
     End Sub
 
     Private Sub cmbDB_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbDB.SelectedValueChanged
-        ' Selection changes are ignored until Form1_Load has finished.
+        ' Selection changes are ignored until frmBokgu_Load has finished.
         If FormLoad = False Then Exit Sub
 
         '초기화
